@@ -454,9 +454,15 @@ Module ModTrivia
     End Sub
 #End Region
 #Region "Sound"
-    'Declare
-    Public Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" _
-        (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    ''' <summary>
+    ''' Plays the named .wav file through the framework's SoundPlayer; flags 0, the only value the
+    ''' callers pass, plays it synchronously.
+    ''' </summary>
+    Public Function PlaySound(ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+        Dim sndPlayer As New System.Media.SoundPlayer(lpszName)
+        sndPlayer.PlaySync()
+        Return 1
+    End Function
     ''' <summary>
     ''' Passes Click.wav with zero flags, which plays it synchronously, so PlayClick returns only
     ''' after the sound ends; nothing plays while g_blnSound is False.
