@@ -60,6 +60,23 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
+    ''' Presses Play and answers the options form: the skill level (0 Novice, 1 Average, 2 Expert),
+    ''' every category, then Load Game. The Good Luck panel then waits for Begin.
+    ''' </summary>
+    Sub PlayAllCategories(ByVal frm As frmSolnoLio, ByVal intSkill As Integer)
+        Using dlgScript As New DialogScript()
+            dlgScript.Expect(Of frmOptions)(Sub(frmOpt)
+                                                 Dim radSkill() As RadioButton = {frmOpt.radLow, frmOpt.radMedium, frmOpt.radHigh}
+                                                 radSkill(intSkill).Checked = True
+                                                 frmOpt.BtnSelectAll.PerformClick()
+                                                 frmOpt.btnStart.PerformClick()
+                                             End Sub)
+            frm.btnPlay.PerformClick()
+            Assert.True(dlgScript.Done)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Puts the main window away without closing it, since closing ends the process.
     ''' </summary>
     Sub HideMainWindow(ByVal frm As frmSolnoLio)
@@ -98,7 +115,7 @@ End Module
 
 ''' <summary>
 ''' Answers the modal dialogs that a call opens. Every message box is noted by its title and
-''' closed; each step waits for an open form that it matches and then acts on it. Steps run one at
+''' closed, and so is any other dialog once no step is left; each step waits for an open form that it matches and then acts on it. Steps run one at
 ''' a time and are posted to the form rather than run inside the timer tick, so the timer keeps
 ''' ticking, and closing message boxes, while a step's click is under way.
 ''' </summary>
@@ -128,7 +145,7 @@ Friend Class DialogScript
     ''' </summary>
     Public Function Input(ByVal strAnswer As String) As DialogScript
         m_qSteps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
-            Function(frm) frm.AcceptButton IsNot Nothing AndAlso frm.Controls.OfType(Of TextBox)().Any(),
+            Function(frm) frm.AcceptButton IsNot Nothing AndAlso frm.DialogResult = DialogResult.None AndAlso frm.Controls.OfType(Of TextBox)().Any(),
             Sub(frm)
                 frm.Controls.OfType(Of TextBox)().First().Text = strAnswer
                 frm.AcceptButton.PerformClick()
@@ -153,7 +170,13 @@ Friend Class DialogScript
                 frm.Close()
                 Exit Sub
             End If
-            If m_blnStepRunning OrElse m_qSteps.Count = 0 OrElse Not m_qSteps.Peek().Key(frm) Then Continue For
+            If TypeOf frm Is frmSolnoLio OrElse m_blnStepRunning Then Continue For
+            If m_qSteps.Count = 0 Then
+                MessageTitles.Add("Unexpected: " & frm.Text)
+                frm.Close()
+                Exit Sub
+            End If
+            If Not m_qSteps.Peek().Key(frm) Then Continue For
             Dim actStep As Action(Of Form) = m_qSteps.Dequeue().Value
             m_blnStepRunning = True
             frm.BeginInvoke(New MethodInvoker(
