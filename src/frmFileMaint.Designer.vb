@@ -98,7 +98,7 @@ Partial Class frmFileMaint
         Me.radCategory8.Name = "radCategory8"
         Me.radCategory8.Size = New System.Drawing.Size(152, 16)
         Me.radCategory8.TabIndex = 8
-        Me.radCategory8.Text = "Culture and Stuff"
+        Me.radCategory8.Text = "Sports"
         '
         'radCategory7
         '
@@ -107,7 +107,7 @@ Partial Class frmFileMaint
         Me.radCategory7.Name = "radCategory7"
         Me.radCategory7.Size = New System.Drawing.Size(136, 16)
         Me.radCategory7.TabIndex = 7
-        Me.radCategory7.Text = "Skill Testing"
+        Me.radCategory7.Text = "Quotes"
         '
         'radCategory0
         '
@@ -143,7 +143,7 @@ Partial Class frmFileMaint
         Me.radCategory3.Name = "radCategory3"
         Me.radCategory3.Size = New System.Drawing.Size(112, 16)
         Me.radCategory3.TabIndex = 3
-        Me.radCategory3.Text = "Medicine"
+        Me.radCategory3.Text = "Places"
         '
         'radCategory4
         '
@@ -152,7 +152,7 @@ Partial Class frmFileMaint
         Me.radCategory4.Name = "radCategory4"
         Me.radCategory4.Size = New System.Drawing.Size(120, 16)
         Me.radCategory4.TabIndex = 4
-        Me.radCategory4.Text = "Movies"
+        Me.radCategory4.Text = "Political"
         '
         'radCategory5
         '
@@ -161,7 +161,7 @@ Partial Class frmFileMaint
         Me.radCategory5.Name = "radCategory5"
         Me.radCategory5.Size = New System.Drawing.Size(88, 16)
         Me.radCategory5.TabIndex = 5
-        Me.radCategory5.Text = "Music"
+        Me.radCategory5.Text = "PotLuck"
         '
         'radCategory6
         '
@@ -179,7 +179,7 @@ Partial Class frmFileMaint
         Me.radCategory9.Name = "radCategory9"
         Me.radCategory9.Size = New System.Drawing.Size(120, 16)
         Me.radCategory9.TabIndex = 9
-        Me.radCategory9.Text = "Sport"
+        Me.radCategory9.Text = "Vocabulary"
         '
         'radCategory11
         '
@@ -188,7 +188,7 @@ Partial Class frmFileMaint
         Me.radCategory11.Name = "radCategory11"
         Me.radCategory11.Size = New System.Drawing.Size(104, 16)
         Me.radCategory11.TabIndex = 11
-        Me.radCategory11.Text = "Television"
+        Me.radCategory11.Text = "World Capitals"
         '
         'radCategory10
         '
@@ -197,7 +197,7 @@ Partial Class frmFileMaint
         Me.radCategory10.Name = "radCategory10"
         Me.radCategory10.Size = New System.Drawing.Size(80, 16)
         Me.radCategory10.TabIndex = 10
-        Me.radCategory10.Text = "Technology"
+        Me.radCategory10.Text = "Water"
         '
         'lblQuest
         '

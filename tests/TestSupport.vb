@@ -125,6 +125,7 @@ Friend Class DialogScript
     Private ReadOnly m_qSteps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private WithEvents m_tmrPoll As New Timer With {.Interval = 20}
     Private m_blnStepRunning As Boolean
+    Private ReadOnly m_frmStepped As New HashSet(Of Form)
     Public ReadOnly MessageTitles As New List(Of String)
 
     Public Sub New()
@@ -179,6 +180,7 @@ Friend Class DialogScript
             If Not m_qSteps.Peek().Key(frm) Then Continue For
             Dim actStep As Action(Of Form) = m_qSteps.Dequeue().Value
             m_blnStepRunning = True
+            m_frmStepped.Add(frm)
             frm.BeginInvoke(New MethodInvoker(
                 Sub()
                     Try
@@ -194,6 +196,11 @@ Friend Class DialogScript
     Public Sub Dispose() Implements IDisposable.Dispose
         m_tmrPoll.Stop()
         m_tmrPoll.Dispose()
+        ' Disposed here, on this thread: Mono's finalizer would dispose a dialog that has an owner on
+        ' its own thread, and fail there.
+        For Each frm As Form In m_frmStepped.Where(Function(frmDialog) Not frmDialog.Visible)
+            frm.Dispose()
+        Next
     End Sub
 
 End Class
