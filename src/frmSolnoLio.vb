@@ -1263,8 +1263,9 @@ Public Class frmSolnoLio
 
     Private Sub btnCount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCount.Click
 
-        ' Lists the category counters for the panel that F12 reveals, followed by the overall
-        ' question total.
+        ' Counts SolnoLio.dat afresh, then lists the category counters for the panel that F12
+        ' reveals, followed by the overall question total.
+        GetCategoricalCount()
         With lstCatCount.Items
             .Clear()
             .Add(CStr(g_intGeographyCount) + " - Geography")
