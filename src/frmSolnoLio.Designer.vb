@@ -218,19 +218,19 @@ Partial Class frmSolnoLio
         '
         'picBrainGear
         '
-        Me.picBrainGear.TabStop = False
         Me.picBrainGear.Location = New System.Drawing.Point(12, 8)
         Me.picBrainGear.Name = "picBrainGear"
         Me.picBrainGear.Size = New System.Drawing.Size(90, 90)
         Me.picBrainGear.TabIndex = 0
+        Me.picBrainGear.TabStop = False
         '
         'picBoard
         '
-        Me.picBoard.TabStop = False
         Me.picBoard.Location = New System.Drawing.Point(110, 8)
         Me.picBoard.Name = "picBoard"
         Me.picBoard.Size = New System.Drawing.Size(480, 90)
         Me.picBoard.TabIndex = 1
+        Me.picBoard.TabStop = False
         '
         'lblRound
         '
@@ -521,27 +521,27 @@ Partial Class frmSolnoLio
         '
         'picRob1
         '
-        Me.picRob1.TabStop = False
         Me.picRob1.Location = New System.Drawing.Point(12, 536)
         Me.picRob1.Name = "picRob1"
         Me.picRob1.Size = New System.Drawing.Size(64, 48)
         Me.picRob1.TabIndex = 19
+        Me.picRob1.TabStop = False
         '
         'picRob2
         '
-        Me.picRob2.TabStop = False
         Me.picRob2.Location = New System.Drawing.Point(100, 536)
         Me.picRob2.Name = "picRob2"
         Me.picRob2.Size = New System.Drawing.Size(64, 48)
         Me.picRob2.TabIndex = 20
+        Me.picRob2.TabStop = False
         '
         'picRob3
         '
-        Me.picRob3.TabStop = False
         Me.picRob3.Location = New System.Drawing.Point(624, 536)
         Me.picRob3.Name = "picRob3"
         Me.picRob3.Size = New System.Drawing.Size(64, 48)
         Me.picRob3.TabIndex = 21
+        Me.picRob3.TabStop = False
         '
         'tmrIntro
         '
