@@ -17,6 +17,8 @@ Public Class frmAbout
     End Sub
 
     Private Sub frmAbout_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmAbout_Closing
         FadeOut()
     End Sub
     Private Sub FadeOut()

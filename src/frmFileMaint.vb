@@ -684,6 +684,8 @@ Public Class frmFileMaint
     Private Sub frmFileMaint_Closing(ByVal sender As Object, _
             ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmFileMaint_Closing
         FadeOut()
 
     End Sub

@@ -150,6 +150,8 @@ Public Class frmHighScores
 
     'begin fading the form out
     Private Sub frmHighScores_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmHighScores_Closing
         Call FadeOut()
     End Sub
 

@@ -102,7 +102,9 @@ Public Class frmInstructions
     'begin fading the form out
     Private Sub frmHighScores_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' The Handles MyBase.Closing clause binds this handler to this form, despite the name it
-        ' carries.
+        ' carries. It is unhooked first, so that the Close at the end of FadeOut does not raise
+        ' Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmHighScores_Closing
         Call FadeOut()
     End Sub
 

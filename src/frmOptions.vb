@@ -682,6 +682,8 @@ Public Class frmOptions
     ''' </summary>
     Private Sub frmOptions_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         '**** Fade window out ****
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmOptions_Closing
         FadeOut()
 
     End Sub

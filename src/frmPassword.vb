@@ -71,6 +71,8 @@ Public Class frmPassword
 
     Private Sub frmPassword_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmPassword_Closing
         FadeOut()
 
     End Sub
