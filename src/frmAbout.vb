@@ -22,9 +22,11 @@ Public Class frmAbout
         FadeOut()
     End Sub
     Private Sub FadeOut()
-        ' Lowers opacity a tenth per pass until it reads zero.
+        ' Lowers opacity a tenth per pass until it reads zero, pausing 15 ms after each pass so
+        ' that the fade shows.
         Do
             Me.Opacity = Me.Opacity - 0.1
+            Threading.Thread.Sleep(15)
         Loop Until Me.Opacity = 0
         Me.Close()
     End Sub

@@ -691,8 +691,8 @@ Public Class frmFileMaint
     End Sub
 
     ''' <summary>
-    ''' Opacity drops by 0.1 on each pass, with no pause between passes, until it reads zero; then
-    ''' the form closes.
+    ''' Opacity drops by 0.1 on each pass, with a 15 ms pause after each so that the fade shows,
+    ''' until it reads zero; then the form closes.
     ''' </summary>
     Private Sub FadeOut()
 
@@ -700,6 +700,7 @@ Public Class frmFileMaint
 
         Do
             Opacity -= 0.1
+            Threading.Thread.Sleep(15)
         Loop Until Opacity = 0
         Close()
 

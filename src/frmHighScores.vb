@@ -157,10 +157,11 @@ Public Class frmHighScores
 
     'allows the form to gracefully fade out
     Private Sub FadeOut()
-        ' The loop runs without pausing on the UI thread, lowering opacity by 0.1 until it reads
-        ' exactly 0, and then closes the form.
+        ' The loop lowers opacity by 0.1, pausing 15 ms after each pass so that the fade shows,
+        ' until it reads exactly 0, and then closes the form.
         Do
             Me.Opacity = Me.Opacity - 0.1
+            Threading.Thread.Sleep(15)
         Loop Until Me.Opacity = 0
 
         Me.Close()

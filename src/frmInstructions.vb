@@ -110,10 +110,11 @@ Public Class frmInstructions
 
     'allows the form to gracefully fade out
     Private Sub FadeOut()
-        ' Opacity drops by 0.1 in a loop that does not pause between steps, until it reads exactly
-        ' 0.
+        ' Opacity drops by 0.1 in a loop that pauses 15 ms after each step, so that the fade shows,
+        ' until it reads exactly 0.
         Do
             Me.Opacity = Me.Opacity - 0.1
+            Threading.Thread.Sleep(15)
         Loop Until Me.Opacity = 0
 
         ' The form closes only after opacity has reached 0.

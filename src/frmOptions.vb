@@ -694,9 +694,10 @@ Public Class frmOptions
         '*  Called By:  frmOptions.Closing
         '********************************************************************************************************************************
         Do
-            ' Each pass lowers opacity by 0.1 with no delay between passes, so a fully shown
-            ' window takes ten passes.
+            ' Each pass lowers opacity by 0.1 and pauses 15 ms so that the fade shows, so a fully
+            ' shown window takes ten passes.
             Opacity -= 10 / 100
+            Threading.Thread.Sleep(15)
         Loop While Opacity <> 0
         Me.Close()
 

@@ -79,8 +79,10 @@ Public Class frmPassword
 
     Private Sub FadeOut()
 
+        ' A 15 ms pause after each step lets the fade show.
         Do
             Opacity -= 0.1
+            Threading.Thread.Sleep(15)
         Loop Until Opacity = 0
 
         Me.Close()

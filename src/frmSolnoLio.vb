@@ -1163,8 +1163,8 @@ Public Class frmSolnoLio
 #Region " FadeOut Code "
 
     ''' <summary>
-    ''' Plays the farewell sound if sound is on and lowers Opacity in steps of 0.05. End then stops
-    ''' the program, so no code after a FadeOut call runs.
+    ''' Plays the farewell sound if sound is on and lowers Opacity in steps of 0.05, 15 ms apart so
+    ''' that the fade shows. End then stops the program, so no code after a FadeOut call runs.
     ''' </summary>
     Private Sub FadeOut()
 
@@ -1175,6 +1175,7 @@ Public Class frmSolnoLio
 
         Do
             Opacity -= 0.05
+            Threading.Thread.Sleep(15)
         Loop Until Opacity = 0
         End
 
