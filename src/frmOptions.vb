@@ -532,8 +532,9 @@ Public Class frmOptions
     End Function
 
     ''' <summary>
-    ''' Sums the question counts of the checked categories, sets each one's global flag and counts
-    ''' them. If the total is below 30, it undoes the flags and reports a shortfall instead.
+    ''' Sums the question counts of the checked categories, each up to its share of the 30, sets
+    ''' each one's global flag and counts them. If the total is below 30, it undoes the flags and
+    ''' reports a shortfall instead.
     ''' </summary>
     Private Sub GetSelectedCategories()
         '********************************************************************************************************************************
@@ -642,16 +643,32 @@ Public Class frmOptions
             End Select
         Next
 
+        ' Each category gives only its share of the split, and LoadQuestion can draw no more than
+        ' a category holds, so the questions beyond a category's share are taken off the total.
+        Dim intShares(11) As Integer
+        Dim intCounts() As Integer = {g_intGeographyCount, g_intHistoryCount, g_intLiteratureCount, g_intPlacesCount, _
+            g_intPoliticalCount, g_intPotLuckCount, g_intQuotesCount, g_intScienceCount, g_intSportsCount, _
+            g_intVocabularyCount, g_intWaterCount, g_intWorldCapitalsCount}
+        Dim intSelected As Integer = 0
+        LoadSplitDistribution(g_intCategoryCount, intShares)
+        For intCategory = 0 To 11
+            If chkCat(intCategory).Checked = True Then
+                intTotal -= Math.Max(intCounts(intCategory) - intShares(intSelected), 0)
+                intSelected += 1
+            End If
+        Next
+
         ' For example, Places with 12 and Quotes with 15 give 27, which is below 30, so this path
-        ' runs; adding a category of 5 brings the total to 32, which passes.
+        ' runs; adding a category of 5 makes the shares 10 each, of which the three can give only
+        ' 10 + 10 + 5 = 25, so it still runs.
         If intTotal < 30 Then
             m_blnQuestionShortfall = True
             ' Clearing the flags and the count here keeps a rejected selection from being carried
             ' into the next attempt.
             ResetCategoricalBooleans()
             g_intCategoryCount = 0
-            ' The message shows the actual total, so the player can see how far short the
-            ' selection is.
+            ' The message shows the total the shares can draw, so the player can see how far short
+            ' the selection is.
             MsgBox("Please select an additional category." & vbCr & "You only have " & intTotal & _
                    " questions selected." & vbCr & "You need to have at least 30 questions" & _
                    vbCr & "possible among your selected categories.", MsgBoxStyle.Critical, "Select Additional Category")

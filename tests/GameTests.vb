@@ -96,11 +96,13 @@ Public Class GameTests
 
     ''' <summary>
     ''' Load Game refuses a missing skill level, a missing category and fewer than 30 questions,
-    ''' keeping the form open each time; closing the form then cancels back to the idle screen.
+    ''' also when a category holds fewer than its share, keeping the form open each time; closing
+    ''' the form then cancels back to the idle screen.
     ''' </summary>
     <Fact>
     Public Sub OptionsRefuseIncompleteChoicesAndClosingCancels()
         NewFolder()
+        File.AppendAllLines("SolnoLio.dat", Enumerable.Range(1, 10).Select(Function(intLine) "History|Question " & intLine & "|a|b|c|d"))
         Dim frm As frmSolnoLio = StartMainWindow()
         Dim intCheckedAfterSelectAll As Integer
         Dim intCheckedAfterClearAll As Integer
@@ -116,13 +118,19 @@ Public Class GameTests
                                              End Sub)
             dlgScript.Expect(Of frmOptions)(Sub(frmOpt)
                                                  frmOpt.chkCat1.Checked = True
+                                                 frmOpt.chkCat3.Checked = True
+                                                 frmOpt.btnStart.PerformClick()
+                                             End Sub)
+            ' Geography's 10 and History's 20 make 30, but Geography's share is 15.
+            dlgScript.Expect(Of frmOptions)(Sub(frmOpt)
+                                                 frmOpt.chkCat3.Checked = False
                                                  frmOpt.chkCat2.Checked = True
                                                  frmOpt.btnStart.PerformClick()
                                              End Sub)
             dlgScript.Expect(Of frmOptions)(Sub(frmOpt) frmOpt.Close())
             frm.btnPlay.PerformClick()
             Assert.True(dlgScript.Done)
-            Assert.Equal({"Skill level not selected", "No Category Selected", "Select Additional Category"}, dlgScript.MessageTitles)
+            Assert.Equal({"Skill level not selected", "No Category Selected", "Select Additional Category", "Select Additional Category"}, dlgScript.MessageTitles)
         End Using
         Assert.Equal(12, intCheckedAfterSelectAll)
         Assert.Equal(0, intCheckedAfterClearAll)
