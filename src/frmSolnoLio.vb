@@ -935,8 +935,9 @@ Public Class frmSolnoLio
     ''' </summary>
     Private Sub GetPlayersName(ByVal intRank As Integer)
 
+        ' The name is saved between '|' separators, so any '|' typed is left out of it.
         Do
-            m_strPlayersName = InputBox("Congratulations, You are #" + CStr(intRank) + ".  Please enter your name for the High Score Hall of Fame? (20 Characters Max)", "High Score")
+            m_strPlayersName = Replace(InputBox("Congratulations, You are #" + CStr(intRank) + ".  Please enter your name for the High Score Hall of Fame? (20 Characters Max)", "High Score"), "|", "")
         Loop Until m_strPlayersName <> ""
 
         ' Trim the name down to twenty characters

@@ -209,7 +209,8 @@ Public Class GameTests
     ''' The Game Over button, as the last round leaves it, ranks the score in the Novice table: a full table takes it in its place and drops
     ''' the lowest, a table not yet full takes a lower score last, a missing table is created with
     ''' it, and a score below a full table changes nothing and asks for no name. A placing score
-    ''' asks the name until one is given and keeps twenty characters of it.
+    ''' asks the name until one is given and keeps twenty characters of it, leaving out the '|'
+    ''' that separates the fields.
     ''' </summary>
     <Theory>
     <InlineData("900,800,700,600,500", 750, "900,800,750,700,600")>
@@ -231,7 +232,7 @@ Public Class GameTests
         frm.grpRound.Visible = True
         Using dlgScript As New DialogScript()
             If blnPlaces Then
-                dlgScript.Input("").Input("Augusta Ada King-Noel of Lovelace").Expect(Of frmHighScores)(Sub(frmTable) frmTable.Close())
+                dlgScript.Input("").Input("Augusta Ada |King-Noel of Lovelace").Expect(Of frmHighScores)(Sub(frmTable) frmTable.Close())
             End If
             frm.btnBegin.PerformClick()
             Assert.Empty(dlgScript.MessageTitles)
