@@ -771,6 +771,10 @@ Public Class frmFileMaint
         Dim intElement As Integer
         Dim recTemp As Trivia
 
+        ' With no question file, or an empty one, Questions is not yet made and there is nothing to
+        ' sort.
+        If m_blnNoQuestions = True Then Exit Sub
+
         ' With four records the upper bound is 3, giving passes 0 to 2 whose comparisons start at
         ' indexes up to 2, then 1, then 0; a single record skips the loop entirely.
         For intRow = 0 To CInt(Questions.GetUpperBound(0) - 1)

@@ -146,8 +146,8 @@ Public Class MaintenanceTests
     End Sub
 
     ''' <summary>
-    ''' With no question file, or an empty one, the form starts locked with only Add usable, and the
-    ''' first Save writes the file with that one question.
+    ''' With no question file, or an empty one, the form starts locked with only Add usable, Sort
+    ''' has nothing to do, and the first Save writes the file with that one question.
     ''' </summary>
     <Theory>
     <InlineData(False)>
@@ -159,6 +159,7 @@ Public Class MaintenanceTests
         Dim strNumber As String = Nothing
         Dim strMessages As List(Of String) = Maintain(Sub(frm)
                                                          strStart = frm.txtNumber.Text & " " & frm.lblInstructions.Visible & " " & frm.btnSave.Enabled & " " & frm.txtQuestion.Enabled & " " & frm.btnNext.Enabled & " " & frm.btnAdd.Enabled
+                                                         frm.mnuFileSort.PerformClick()
                                                          frm.btnAdd.PerformClick()
                                                          FillQuestion(frm, "What is the first question?")
                                                          frm.radCategory0.Checked = True
