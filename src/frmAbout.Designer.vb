@@ -57,7 +57,7 @@ Partial Class frmAbout
         Me.Controls.Add(Me.lblAbout)
         Me.ForeColor = System.Drawing.Color.DarkBlue
         Me.Name = "frmAbout"
-        Me.Opacity = 10
+        Me.Opacity = 0
         Me.ShowInTaskbar = False
         Me.Text = "frmAbout"
         Me.ResumeLayout(False)

@@ -433,7 +433,7 @@ Partial Class frmFileMaint
         'lblInstructions
         '
         Me.lblInstructions.BackColor = System.Drawing.Color.Black
-        Me.lblInstructions.Font = New System.Drawing.Font("Wingdings", 24.0!, System.Drawing.FontStyle.Bold)
+        Me.lblInstructions.Font = New System.Drawing.Font("Tahoma", 16.0!, System.Drawing.FontStyle.Bold)
         Me.lblInstructions.ForeColor = System.Drawing.Color.Blue
         Me.lblInstructions.Location = New System.Drawing.Point(144, 136)
         Me.lblInstructions.Name = "lblInstructions"
