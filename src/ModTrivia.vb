@@ -314,52 +314,52 @@ Module ModTrivia
 
         If IO.File.Exists("SolnoLio.dat") Then
 
-            Dim MyStreamReader As IO.StreamReader
-            MyStreamReader = IO.File.OpenText("SolnoLio.dat")
+            Using MyStreamReader As IO.StreamReader = IO.File.OpenText("SolnoLio.dat")
 
-            Dim strSplitter() As String
-            Dim strCategory As String
+                Dim strSplitter() As String
+                Dim strCategory As String
 
-            ' Lines with an unrecognized category are read but match no Case, so they are skipped
-            ' and no index advances.
-            For intQuestionCount = 1 To g_intQuestionCount
+                ' Lines with an unrecognized category are read but match no Case, so they are
+                ' skipped and no index advances.
+                For intQuestionCount = 1 To g_intQuestionCount
 
-                Dim strAllData As String = MyStreamReader.ReadLine()
-                strSplitter = strAllData.Split(CChar("|"))
+                    Dim strAllData As String = MyStreamReader.ReadLine()
+                    strSplitter = strAllData.Split(CChar("|"))
 
-                strCategory = strSplitter(0).ToUpper()
+                    strCategory = strSplitter(0).ToUpper()
 
-                Select Case strCategory
-                    Case "GEOGRAPHY"
-                        ' The per-category index is passed ByRef so LoadQuestionCategory advances
-                        ' it and the next question of that category goes to the following slot.
-                        LoadQuestionCategory(Geography, intGeography, strSplitter)
-                    Case "HISTORY"
-                        LoadQuestionCategory(History, intHistory, strSplitter)
-                    Case "LITERATURE"
-                        LoadQuestionCategory(Literature, intLiterature, strSplitter)
-                    Case "PLACES"
-                        LoadQuestionCategory(Places, intPlaces, strSplitter)
-                    Case "POLITICAL"
-                        LoadQuestionCategory(Political, intPolitical, strSplitter)
-                    Case "POTLUCK"
-                        LoadQuestionCategory(PotLuck, intPotLuck, strSplitter)
-                    Case "QUOTES"
-                        LoadQuestionCategory(Quotes, intQuotes, strSplitter)
-                    Case "SCIENCE"
-                        LoadQuestionCategory(Science, intScience, strSplitter)
-                    Case "SPORTS"
-                        LoadQuestionCategory(Sports, intSports, strSplitter)
-                    Case "VOCABULARY"
-                        LoadQuestionCategory(Vocabulary, intVocabulary, strSplitter)
-                    Case "WATER"
-                        LoadQuestionCategory(Water, intWater, strSplitter)
-                    Case "WORLD CAPITALS"
-                        LoadQuestionCategory(WorldCapitals, intWorldCapitals, strSplitter)
-                End Select
-            Next
+                    Select Case strCategory
+                        Case "GEOGRAPHY"
+                            ' The per-category index is passed ByRef so LoadQuestionCategory
+                            ' advances it and the next question of that category goes to the
+                            ' following slot.
+                            LoadQuestionCategory(Geography, intGeography, strSplitter)
+                        Case "HISTORY"
+                            LoadQuestionCategory(History, intHistory, strSplitter)
+                        Case "LITERATURE"
+                            LoadQuestionCategory(Literature, intLiterature, strSplitter)
+                        Case "PLACES"
+                            LoadQuestionCategory(Places, intPlaces, strSplitter)
+                        Case "POLITICAL"
+                            LoadQuestionCategory(Political, intPolitical, strSplitter)
+                        Case "POTLUCK"
+                            LoadQuestionCategory(PotLuck, intPotLuck, strSplitter)
+                        Case "QUOTES"
+                            LoadQuestionCategory(Quotes, intQuotes, strSplitter)
+                        Case "SCIENCE"
+                            LoadQuestionCategory(Science, intScience, strSplitter)
+                        Case "SPORTS"
+                            LoadQuestionCategory(Sports, intSports, strSplitter)
+                        Case "VOCABULARY"
+                            LoadQuestionCategory(Vocabulary, intVocabulary, strSplitter)
+                        Case "WATER"
+                            LoadQuestionCategory(Water, intWater, strSplitter)
+                        Case "WORLD CAPITALS"
+                            LoadQuestionCategory(WorldCapitals, intWorldCapitals, strSplitter)
+                    End Select
+                Next
 
-            MyStreamReader.Close()
+            End Using
         Else
             NoQuestionFile()
         End If

@@ -122,32 +122,31 @@ Public Class frmFileMaint
     Private Sub LoadQuestions()
 
         Dim intIndex As Integer
-        Dim srdTemp As StreamReader
         Dim strTemp As String
         Dim arrTemp() As String
         Dim arrDelimit() As Char
 
         ' Open the physical file.
 
-        srdTemp = File.OpenText("SolnoLio.dat")
+        Using srdTemp As StreamReader = File.OpenText("SolnoLio.dat")
 
-        ' Load the first record back into the array.
-        For intIndex = 0 To CInt(Questions.GetUpperBound(0))
-            strTemp = srdTemp.ReadLine
-            ReDim arrDelimit(0)
-            arrDelimit(0) = "|"c
-            ' Every line must split into at least six parts, because indexes 0 to 5 are read
-            ' unconditionally.
-            arrTemp = strTemp.Split(arrDelimit)
-            Questions(intIndex).Category = arrTemp(0)
-            Questions(intIndex).Question = arrTemp(1)
-            Questions(intIndex).Choice1 = arrTemp(2)
-            Questions(intIndex).Choice2 = arrTemp(3)
-            Questions(intIndex).Choice3 = arrTemp(4)
-            Questions(intIndex).Choice4 = arrTemp(5)
-        Next
+            ' Load the first record back into the array.
+            For intIndex = 0 To CInt(Questions.GetUpperBound(0))
+                strTemp = srdTemp.ReadLine
+                ReDim arrDelimit(0)
+                arrDelimit(0) = "|"c
+                ' Every line must split into at least six parts, because indexes 0 to 5 are read
+                ' unconditionally.
+                arrTemp = strTemp.Split(arrDelimit)
+                Questions(intIndex).Category = arrTemp(0)
+                Questions(intIndex).Question = arrTemp(1)
+                Questions(intIndex).Choice1 = arrTemp(2)
+                Questions(intIndex).Choice2 = arrTemp(3)
+                Questions(intIndex).Choice3 = arrTemp(4)
+                Questions(intIndex).Choice4 = arrTemp(5)
+            Next
 
-        srdTemp.Close()
+        End Using
 
     End Sub
 

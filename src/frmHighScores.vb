@@ -75,23 +75,22 @@ Public Class frmHighScores
         ' The file is opened again and the counted number of lines is read. Each line must hold
         ' name|score|date|correct, and a line with fewer than four fields raises an exception. The
         ' fields are converted implicitly from strings, so the date must parse as a Date.
-        Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(strFileName & ".dat")
         Dim i As Integer
         Dim strFields() As String
         Dim strData As String
         Dim strSplit(0) As Char
 
-        For i = 0 To HighScores.GetUpperBound(0)
-            strData = objReader.ReadLine
-            strSplit(0) = "|"
-            strFields = strData.Split(strSplit)
-            HighScores(i).PlayerName = strFields(0)
-            HighScores(i).Score = strFields(1)
-            HighScores(i).ScoreDate = strFields(2)
-            HighScores(i).Correct = strFields(3)
-        Next
-
-        objReader.Close()
+        Using objReader As System.IO.StreamReader = System.IO.File.OpenText(strFileName & ".dat")
+            For i = 0 To HighScores.GetUpperBound(0)
+                strData = objReader.ReadLine
+                strSplit(0) = "|"
+                strFields = strData.Split(strSplit)
+                HighScores(i).PlayerName = strFields(0)
+                HighScores(i).Score = strFields(1)
+                HighScores(i).ScoreDate = strFields(2)
+                HighScores(i).Correct = strFields(3)
+            Next
+        End Using
     End Sub
 
     'this will load the information from the highscores structure into the skill level listbox

@@ -726,25 +726,24 @@ Public Class frmSolnoLio
 
         ReDim HighScores(m_intHighScoreCount - 1)
 
-        Dim fsFileStreamReader As StreamReader
         Dim strBuffer As String
         Dim strItem() As String
         Dim i As Integer
         Dim chrSplit(0) As Char
 
-        fsFileStreamReader = File.OpenText(strFileName + ".dat")
+        Using fsFileStreamReader As StreamReader = File.OpenText(strFileName + ".dat")
 
-        For i = 0 To HighScores.GetUpperBound(0)
-            strBuffer = fsFileStreamReader.ReadLine
-            chrSplit(0) = "|"
-            strItem = strBuffer.Split(chrSplit)
-            HighScores(i).PlayerName = strItem(0)
-            HighScores(i).Score = CInt(strItem(1))
-            HighScores(i).ScoreDate = CDate(strItem(2))
-            HighScores(i).Correct = CInt(strItem(3))
-        Next i
+            For i = 0 To HighScores.GetUpperBound(0)
+                strBuffer = fsFileStreamReader.ReadLine
+                chrSplit(0) = "|"
+                strItem = strBuffer.Split(chrSplit)
+                HighScores(i).PlayerName = strItem(0)
+                HighScores(i).Score = CInt(strItem(1))
+                HighScores(i).ScoreDate = CDate(strItem(2))
+                HighScores(i).Correct = CInt(strItem(3))
+            Next i
 
-        fsFileStreamReader.Close()
+        End Using
 
     End Sub
 
