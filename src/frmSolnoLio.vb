@@ -1200,8 +1200,9 @@ Public Class frmSolnoLio
             lstCatCount.BringToFront()
         End If
 
-        ' Added this new reveal for maintenance use only
-        If e.KeyCode = Keys.F10 Then
+        ' Added this new reveal for maintenance use only; before the first game there is no Quiz to
+        ' list, so F10 then does nothing.
+        If e.KeyCode = Keys.F10 AndAlso Quiz IsNot Nothing Then
             lstQuestions.Visible = Not lstQuestions.Visible
             lstQuestions.BringToFront()
             Dim i As Integer

@@ -107,13 +107,16 @@ Public Class MenuTests
 
     ''' <summary>
     ''' F10 lists the game's thirty questions, nine lines each: number, category, question, the four
-    ''' choices and the slot of the right one.
+    ''' choices and the slot of the right one. Before the first game it does nothing.
     ''' </summary>
     <Fact>
     Public Sub F10ListsTheThirtyQuestionsOfTheGame()
         NewFolder()
         Dim dicRight As Dictionary(Of String, String) = ShippedQuestions().Select(Function(strLine) strLine.Split("|"c)).ToDictionary(Function(strField) strField(1), Function(strField) strField(2))
         Dim frm As frmSolnoLio = StartMainWindow()
+        Quiz = Nothing
+        PressKey(frm, Keys.F10)
+        Assert.False(frm.lstQuestions.Visible)
         PlayAllCategories(frm, 0)
         PressKey(frm, Keys.F10)
         Assert.True(frm.lstQuestions.Visible)
