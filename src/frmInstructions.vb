@@ -100,11 +100,9 @@ Public Class frmInstructions
     End Sub
 
     'begin fading the form out
-    Private Sub frmHighScores_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' The Handles MyBase.Closing clause binds this handler to this form, despite the name it
-        ' carries. It is unhooked first, so that the Close at the end of FadeOut does not raise
-        ' Closing again.
-        RemoveHandler MyBase.Closing, AddressOf frmHighScores_Closing
+    Private Sub frmInstructions_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Unhooked first, so that the Close at the end of FadeOut does not raise Closing again.
+        RemoveHandler MyBase.Closing, AddressOf frmInstructions_Closing
         Call FadeOut()
     End Sub
 
