@@ -51,18 +51,18 @@ Public Class frmHighScores
         ' If a level's file is missing, that list keeps just its two header rows.
         If System.IO.File.Exists(strFileName & ".dat") Then
             Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(strFileName & ".dat")
-            Dim lngCount As Integer
+            Dim intCount As Integer
             ' Lines are counted first so the array can be sized exactly; for example, three lines
             ' give bounds 0 To 2.
             Do While objReader.Peek <> -1
                 objReader.ReadLine()
-                lngCount += 1
+                intCount += 1
             Loop
             objReader.Close()
 
             ' An empty file skips the ReDim, so HighScores is never sized to zero.
-            If lngCount > 0 Then
-                ReDim HighScores(0 To lngCount - 1)
+            If intCount > 0 Then
+                ReDim HighScores(0 To intCount - 1)
 
                 Call LoadHighScores(strFileName)
                 Call LoadListBox(strFileName)
