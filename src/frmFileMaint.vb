@@ -131,7 +131,7 @@ Public Class frmFileMaint
         Using srdTemp As StreamReader = File.OpenText("SolnoLio.dat")
 
             ' Load the first record back into the array.
-            For intIndex = 0 To CInt(Questions.GetUpperBound(0))
+            For intIndex = 0 To Questions.GetUpperBound(0)
                 strTemp = srdTemp.ReadLine
                 ReDim arrDelimit(0)
                 arrDelimit(0) = "|"c
@@ -458,11 +458,11 @@ Public Class frmFileMaint
             If m_blnNoQuestions = False Then
                 ' Preserve keeps the existing records; with three records the upper bound goes
                 ' from 2 to 3 and the new question lands at index 3.
-                ReDim Preserve Questions(CInt(Questions.GetUpperBound(0) + 1))
+                ReDim Preserve Questions(Questions.GetUpperBound(0) + 1)
             Else
                 ' On the no-questions path nothing has set m_intRecordNumber, so it is still 0 and
                 ' this creates a single-slot array for the first question.
-                ReDim Questions(CInt(m_intRecordNumber))
+                ReDim Questions(m_intRecordNumber)
                 m_blnNoQuestions = False
             End If
             ' Take this record number and set it to the last one.
@@ -524,7 +524,7 @@ Public Class frmFileMaint
 
         swrSaveQuestion = File.CreateText("SolnoLio.dat")
 
-        For intIndex = 0 To CInt(Questions.GetUpperBound(0))
+        For intIndex = 0 To Questions.GetUpperBound(0)
             strSave(0) = Questions(intIndex).Category
             strSave(1) = Questions(intIndex).Question
             strSave(2) = Questions(intIndex).Choice1
@@ -776,9 +776,9 @@ Public Class frmFileMaint
 
         ' With four records the upper bound is 3, giving passes 0 to 2 whose comparisons start at
         ' indexes up to 2, then 1, then 0; a single record skips the loop entirely.
-        For intRow = 0 To CInt(Questions.GetUpperBound(0) - 1)
+        For intRow = 0 To Questions.GetUpperBound(0) - 1
             blnSwapped = False
-            For intElement = 0 To CInt(Questions.GetUpperBound(0) - (intRow + 1))
+            For intElement = 0 To Questions.GetUpperBound(0) - (intRow + 1)
                 ' Plain string comparison, so "history" before "geography" is swapped because "h"
                 ' sorts after "g". Equal categories are never swapped, so questions within a
                 ' category keep their order.
