@@ -200,7 +200,6 @@ Module ModTrivia
     ''' </summary>
     Public Sub GetCategoricalCount()
         Dim intLineCount    As Integer
-        Dim strCount        As String
 
         'Initializes each to zero
         g_intGeographyCount = 0

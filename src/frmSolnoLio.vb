@@ -809,8 +809,6 @@ Public Class frmSolnoLio
         Dim intArrayPosition As Integer
         Dim intPosition As Integer
 
-        Dim dtDate As Date = Today
-
         For intArrayPosition = 0 To HighScores.GetUpperBound(0) - 1
             blnMovement = False
             For intPosition = 0 To HighScores.GetUpperBound(0) - (intArrayPosition + 1)
@@ -873,9 +871,6 @@ Public Class frmSolnoLio
         Dim fsFileStreamReader As StreamReader
         Dim fsFileStreamWriter As StreamWriter
         Dim strRecord(3) As String
-        Dim strBuffer As String
-        Dim strItem() As String
-        Dim chrSplit(0) As Char
         Dim strToday As String = Today.ToShortDateString
 
         ' Check for file existence
@@ -888,9 +883,7 @@ Public Class frmSolnoLio
             ' Determine the number of entries in the high score table 
             While fsFileStreamReader.Peek <> -1
                 intCount += 1
-                strBuffer = fsFileStreamReader.ReadLine
-                chrSplit(0) = "|"
-                strItem = strBuffer.Split(chrSplit)
+                fsFileStreamReader.ReadLine()
             End While
             m_intHighScoreCount = intCount
 
