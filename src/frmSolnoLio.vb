@@ -950,14 +950,14 @@ Public Class frmSolnoLio
     ''' </summary>
     Private Sub DisplayRoundInstructions()
 
-        Dim dblCorrectRonundPercent As Double
-        Dim dblTotalRoundCorrectlPercent As Double
+        Dim dblCorrectRoundPercent As Double
+        Dim dblTotalCorrectPercent As Double
 
         ' Calculate the percentages correct for the round and so far total
         If m_intCorrectRound = 0 Then
-            dblCorrectRonundPercent = 0
+            dblCorrectRoundPercent = 0
         Else
-            dblCorrectRonundPercent = (m_intCorrectRound / 10)
+            dblCorrectRoundPercent = (m_intCorrectRound / 10)
         End If
 
         '  m_intRound is only incremented once we have completed the first round (Round One)
@@ -980,11 +980,11 @@ Public Class frmSolnoLio
                 Case 10
                     lblInfo.Text = "Outstanding!  You answered all 10 questions correct in Round #1 (100%)."
                 Case 8, 9
-                    lblInfo.Text = "Fantastic!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRonundPercent, 0) + ")."
+                    lblInfo.Text = "Fantastic!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRoundPercent, 0) + ")."
                 Case 6, 7
-                    lblInfo.Text = "Good Job!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRonundPercent, 0) + ")."
+                    lblInfo.Text = "Good Job!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRoundPercent, 0) + ")."
                 Case 1, 2, 3, 4, 5
-                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRonundPercent, 0) + ")."
+                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #1 (" + FormatPercent(dblCorrectRoundPercent, 0) + ")."
                 Case 0
                     lblInfo.Text = "You answered all the questions wrong in Round #1 (0%)."
             End Select
@@ -995,21 +995,21 @@ Public Class frmSolnoLio
                 Case 10
                     lblInfo.Text = "Awesome!  You answered all 10 questions correct in Round #2 (100%).  "
                 Case 8, 9
-                    lblInfo.Text = "Way to go!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "Way to go!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 6, 7
-                    lblInfo.Text = "Nice Job!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "Nice Job!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 1, 2, 3, 4, 5
-                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #2 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 0
                     lblInfo.Text = "You answered all the questions wrong in Round #2 (0%).  "
             End Select
             ' Calculate the total so far percentages
             If m_intTotalCorrect = 0 Then
-                dblTotalRoundCorrectlPercent = 0
+                dblTotalCorrectPercent = 0
             Else
-                dblTotalRoundCorrectlPercent = (m_intTotalCorrect / 20)
+                dblTotalCorrectPercent = (m_intTotalCorrect / 20)
             End If
-            lblInfo.Text += ("You have answered a total of " + CStr(m_intTotalCorrect) + " questions correct out of 20 questions possible (" + FormatPercent(dblTotalRoundCorrectlPercent, 0) + ").")
+            lblInfo.Text += ("You have answered a total of " + CStr(m_intTotalCorrect) + " questions correct out of 20 questions possible (" + FormatPercent(dblTotalCorrectPercent, 0) + ").")
             btnBegin.Text = "&Begin Round Three"
         ElseIf m_intRound = 4 Then
             grpRound.Text = "Round #3 Statistics"
@@ -1017,21 +1017,21 @@ Public Class frmSolnoLio
                 Case 10
                     lblInfo.Text = "Far Out!  You answered all 10 questions correct in Round #3 (100%).  "
                 Case 8, 9
-                    lblInfo.Text = "Good Work!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "Good Work!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 6, 7
-                    lblInfo.Text = "Nice Play!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "Nice Play!  You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 1, 2, 3, 4, 5
-                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRonundPercent, 0) + ").  "
+                    lblInfo.Text = "You answered " + CStr(m_intCorrectRound) + " questions correct in Round #3 (" + FormatPercent(dblCorrectRoundPercent, 0) + ").  "
                 Case 0
                     lblInfo.Text = "You answered all the questions wrong in Round #3 (0%).  "
             End Select
             ' Calculate the total so far percentages
             If m_intTotalCorrect = 0 Then
-                dblTotalRoundCorrectlPercent = 0
+                dblTotalCorrectPercent = 0
             Else
-                dblTotalRoundCorrectlPercent = (m_intTotalCorrect / 30)
+                dblTotalCorrectPercent = (m_intTotalCorrect / 30)
             End If
-            lblInfo.Text += ("You answered a total of " + CStr(m_intTotalCorrect) + " questions correct out of 30 questions possible (" + FormatPercent(dblTotalRoundCorrectlPercent, 0) + ").")
+            lblInfo.Text += ("You answered a total of " + CStr(m_intTotalCorrect) + " questions correct out of 30 questions possible (" + FormatPercent(dblTotalCorrectPercent, 0) + ").")
             btnBegin.Text = "&Game Over"
         End If
         ' The round counters are cleared only after the text above has used them.
@@ -1275,7 +1275,7 @@ Public Class frmSolnoLio
             .Add(CStr(g_intVocabularyCount) + " - Vocabulary")
             .Add(CStr(g_intWaterCount) + " - Water")
             .Add(CStr(g_intWorldCapitalsCount) + " - World")
-            .Add(CStr(g_intMispelledCategory) + " - Mispelled")
+            .Add(CStr(g_intMisspelledCategory) + " - Mispelled")
             .Add("--------------------------")
             .Add(CStr(g_intQuestionCount) + " - Total Questions")
         End With
