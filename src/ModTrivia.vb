@@ -107,7 +107,7 @@ Module ModTrivia
     ''' Counts lines whose category field matches none of the known names; those lines still count
     ''' toward g_intQuestionCount but are loaded into no array.
     ''' </summary>
-    Public g_intMispelledCategory   As Integer
+    Public g_intMisspelledCategory  As Integer
 
     'Booleans
     Public g_blnGeography       As Boolean
@@ -214,7 +214,7 @@ Module ModTrivia
         g_intVocabularyCount = 0
         g_intWaterCount = 0
         g_intWorldCapitalsCount = 0
-        g_intMispelledCategory = 0
+        g_intMisspelledCategory = 0
 
         'If the file exists
         If IO.File.Exists("SolnoLio.dat") Then
@@ -263,7 +263,7 @@ Module ModTrivia
                     Case "WORLD CAPITALS"
                         g_intWorldCapitalsCount += 1
                     Case Else
-                        g_intMispelledCategory += 1
+                        g_intMisspelledCategory += 1
                 End Select
             Loop
 

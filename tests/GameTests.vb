@@ -187,7 +187,7 @@ Public Class GameTests
         GetCategoricalCount()
         LoadCategoricalArrays()
         Assert.Equal(121, g_intQuestionCount)
-        Assert.Equal(1, g_intMispelledCategory)
+        Assert.Equal(1, g_intMisspelledCategory)
         Assert.Equal(10, g_intWorldCapitalsCount)
 
         Dim trvLoaded() As Trivia = {Geography, History, Literature, Places, Political, PotLuck, Quotes, Science, Sports, Vocabulary, Water, WorldCapitals}.SelectMany(Function(trvArray) trvArray).Where(Function(trv) trv.Question IsNot Nothing).ToArray()

@@ -78,7 +78,7 @@ Public Class MaintenanceTests
         GetCategoricalCount()
         LoadCategoricalArrays()
         Assert.Equal(11, g_intWaterCount)
-        Assert.Equal(0, g_intMispelledCategory)
+        Assert.Equal(0, g_intMisspelledCategory)
         Assert.Contains(Water, Function(trv) trv.Question = "Which sea has no coastline?")
     End Sub
 
