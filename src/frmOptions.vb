@@ -556,84 +556,84 @@ Public Class frmOptions
 
             Select Case intCategory
 
-                Case 0
+                Case Categories.catGeography
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intGeographyCount
                         g_blnGeography = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 1
+                Case Categories.catHistory
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intHistoryCount
                         g_blnHistory = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 2
+                Case Categories.catLiterature
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intLiteratureCount
                         g_blnLiterature = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 3
+                Case Categories.catPlaces
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intPlacesCount
                         g_blnPlaces = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 4
+                Case Categories.catPolitical
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intPoliticalCount
                         g_blnPolitical = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 5
+                Case Categories.catPotLuck
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intPotLuckCount
                         g_blnPotLuck = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 6
+                Case Categories.catQuotes
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intQuotesCount
                         g_blnQuotes = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 7
+                Case Categories.catScience
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intScienceCount
                         g_blnScience = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 8
+                Case Categories.catSports
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intSportsCount
                         g_blnSports = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 9
+                Case Categories.catVocabulary
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intVocabularyCount
                         g_blnVocabulary = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 10
+                Case Categories.catWater
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intWaterCount
                         g_blnWater = True
                         g_intCategoryCount += 1
                     End If
 
-                Case 11
+                Case Categories.catWorldCapitals
                     If chkCat(intCategory).Checked = True Then
                         intTotal += g_intWorldCapitalsCount
                         g_blnWorldCapitals = True
