@@ -40,7 +40,7 @@ Module ModTrivia
         Dim Correct As Integer
     End Structure
 #End Region
-#Region "Enumerations" 'ConstEnum
+#Region "Enumerations"
     Enum Categories
         catGeography
         catHistory
@@ -56,7 +56,7 @@ Module ModTrivia
         catWorldCapitals
     End Enum
 #End Region
-#Region "Module Level Variables" 'ModVar
+#Region "Module Level Variables"
     'Forms
     Dim frmTrivia       As frmSolnoLio
     Dim frmGameOptions  As frmOptions
