@@ -30,6 +30,7 @@ Partial Class frmInstructions
         '
         'lstInstructions
         '
+        Me.lstInstructions.BackColor = System.Drawing.SystemColors.Window
         Me.lstInstructions.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lstInstructions.ItemHeight = 14
         Me.lstInstructions.Location = New System.Drawing.Point(12, 6)
