@@ -780,10 +780,8 @@ Public Class frmSolnoLio
 
         ' Get the players position, play the music and save to the HighScore array
         If m_intPlayersPosition > 0 Then
-            Dim strFile As String
             If g_blnSound = True Then
-                strFile = "HighScore.wav"
-                PlaySound(strFile, 0, 0)
+                PlaySound("HighScore.wav", 0, 0)
             End If
             ' The player is appended at the end, then sorted into place and the table is trimmed
             ' to five entries.
@@ -1162,8 +1160,7 @@ Public Class frmSolnoLio
     Private Sub FadeOut()
 
         If g_blnSound = True Then
-            Dim strFile As String = "Goodbye.wav"
-            PlaySound(strFile, 0, 0)
+            PlaySound("Goodbye.wav", 0, 0)
         End If
 
         Do
@@ -1241,9 +1238,7 @@ Public Class frmSolnoLio
     Private Sub tmrIntro_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrIntro.Tick
 
         If g_blnSound = True Then
-            Dim strFile As String
-            strFile = "JalriTra.wav"
-            PlaySound(strFile, 0, 0)
+            PlaySound("JalriTra.wav", 0, 0)
         End If
 
         ' I am finally reenabling the play button
